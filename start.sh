@@ -12,6 +12,8 @@ done
 dotnet build "$root/Zaltarex.slnx" -nologo -v q >/dev/null
 app="$root/run/C:/Program Files/Zaltarex"
 mkdir -p "$app/httpd" "$app/CodeX/settings"
+cp -r "$root/stubs/abyssws/bin/Debug/net48/." "$app/httpd/"
+cp "$root/src/CodeX/usermanual.pdf" "$app/CodeX/"
 export PATH="$root/stubs/taskkill:$PATH" MONO_IOMAP=all
 cd "$root/run"
 exec mono "$root/src/bin/Debug/net48/Zaltarex.exe" "${args[@]}"
