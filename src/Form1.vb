@@ -69,7 +69,7 @@ String, ByVal nShowCmd As Int32) As IntPtr
     End Function
 
     Private Function PathInfo(ByVal sPath As String) As String
-        Dim iPos As Integer = sPath.LastIndexOf("\")
+        Dim iPos As Integer = sPath.LastIndexOfAny("\/".ToCharArray())
         Return sPath.Substring(iPos + 1)
     End Function
 

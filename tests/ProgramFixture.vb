@@ -96,7 +96,11 @@ Public Class ProgramFolders
     End Sub
 
     Public Shared Function Field(ByVal owner As Object, ByVal name As String) As Object
-        Return owner.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner)
+        Dim type As Type = owner.GetType()
+        Do While type.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance) Is Nothing
+            type = type.BaseType
+        Loop
+        Return type.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(owner)
     End Function
 
     ' Clicks the named button of a Mono dialog (okButton, openSaveButton, accept_button, ...) once it shows.
@@ -129,8 +133,8 @@ Public Class ProgramFolders
     End Sub
 
     ' Clicks the link of that text on the page that a browser control shows.
-    Public Shared Sub ClickLink(ByVal browser As Control, ByVal text As String)
-        Dim link As LinkLabel = AllControls(browser).OfType(Of LinkLabel).First(Function(l) l.Text = text)
+    Public Shared Sub ClickLink(ByVal browser As Control, ByVal text As String, Optional ByVal index As Integer = 0)
+        Dim link As LinkLabel = AllControls(browser).OfType(Of LinkLabel).Where(Function(l) l.Text = text).ElementAt(index)
         link.GetType().GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
     End Sub
 
