@@ -1,4 +1,3 @@
-
 <Collection("Program")>
 Public Class MainWindowTests
     Implements IDisposable
@@ -11,6 +10,18 @@ Public Class MainWindowTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         ProgramFolders.CloseForms()
+    End Sub
+
+    <Fact>
+    Public Sub SplashStartsTheServerShowsTheMainWindowAndCloses()
+        ProgramFolders.StopServer()
+        Dim splash As New SplashScreen1
+        splash.Show()
+        ProgramFolders.WaitFor(Function() splash.IsDisposed)
+        Dim main As Form1 = Zaltarex.My.MyProject.Forms.Form1
+        Assert.True(main.Visible)
+        Assert.True(ProgramFolders.ServerAnswers())
+        Assert.Equal("Zaltarex", main.CEXWB1.DocumentTitle)
     End Sub
 
     <Fact>
