@@ -144,7 +144,7 @@ Public Class DatabaseTests
 
     Private Shared Function Drag(ByVal main As Form1, ByVal handler As String, ByVal data As DataObject, ByVal keyState As Integer) As DragDropEffects
         Dim e As New DragEventArgs(data, keyState, 10, 10, DragDropEffects.All, DragDropEffects.None)
-        GetType(Control).GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.TransPanel1, {e})
+        ProgramFolders.Raise(main.TransPanel1, handler, e)
         Return e.Effect
     End Function
 

@@ -132,15 +132,15 @@ Public Class MainWindowTests
         Dim main As Form1 = folders.ShowMain()
         Dim files As New DataObject(DataFormats.FileDrop, {folders.Opened})
         Dim drag As New DragEventArgs(files, 0, 10, 10, DragDropEffects.All, DragDropEffects.None)
-        GetType(Control).GetMethod("OnDragEnter", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.CEXWB1, {drag})
+        ProgramFolders.Raise(main.CEXWB1, "OnDragEnter", drag)
         Assert.True(main.TransPanel1.Visible)
         Assert.Equal(0, main.Controls.GetChildIndex(main.TransPanel1))
 
-        GetType(Control).GetMethod("OnDragLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.TransPanel1, {EventArgs.Empty})
+        ProgramFolders.Raise(main.TransPanel1, "OnDragLeave", EventArgs.Empty)
         Assert.Equal(main.Controls.Count - 1, main.Controls.GetChildIndex(main.TransPanel1))
 
         main.TransPanel1.BringToFront()
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main.TransPanel1, {EventArgs.Empty})
+        ProgramFolders.Raise(main.TransPanel1, "OnClick", EventArgs.Empty)
         Assert.False(main.TransPanel1.Visible)
     End Sub
 

@@ -142,6 +142,11 @@ Public Class ProgramFolders
         Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(AllControls(c)))
     End Function
 
+    ' Calls a control's protected On... method, as Windows Forms does when the event happens.
+    Public Shared Sub Raise(ByVal target As Control, ByVal method As String, ByVal e As EventArgs)
+        GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {e})
+    End Sub
+
     ' Raises an event of the browser stand-in through its backing field, as a script would.
     Public Shared Sub RaiseBrowserEvent(ByVal browser As Object, ByVal name As String, ByVal e As EventArgs)
         Dim handler As [Delegate] = Field(browser, name & "Event")

@@ -116,8 +116,9 @@ Namespace csExWB
                     page.SetFlowBreak(page.Controls(page.Controls.Count - 1), True)
                     pageText = pageText.TrimEnd() & vbCrLf
                 ElseIf Not part.StartsWith("<") AndAlso PlainText(part) <> "" Then
-                    Add(New Label With {.Text = PlainText(part), .AutoSize = True}, False)
-                    pageText &= PlainText(part) & " "
+                    Dim words As New Label With {.Text = PlainText(part), .AutoSize = True}
+                    Add(words, False)
+                    pageText &= words.Text & " "
                 End If
             Next
             page.ResumeLayout()
