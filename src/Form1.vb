@@ -31,7 +31,7 @@ String, ByVal nShowCmd As Int32) As IntPtr
         Return decodedText
     End Function
     Public Function Base64Encode(ByVal originalText As String)
-        Dim encodingProvider As New System.Text.ASCIIEncoding()
+        Dim encodingProvider As New System.Text.UTF8Encoding()
         Return Convert.ToBase64String(encodingProvider.GetBytes(originalText))
     End Function
 

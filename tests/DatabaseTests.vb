@@ -51,12 +51,12 @@ Public Class DatabaseTests
     <Fact>
     Public Sub OpeningADatabaseLoadsTheChosenFolder_AFolderThatIsNoDatabaseIsRefused()
         Dim main As Form1 = ShowDatabase()
-        Dim other As String = Path.Combine(databases, "Other.pgco")
+        Dim other As String = Path.Combine(databases, "Café.pgco")
         Directory.CreateDirectory(Path.Combine(other, "temp", "dragged"))
         main.FolderBrowserDialog1.SelectedPath = other
         ProgramFolders.Answer(Function() ProgramFolders.ClickWhenShown(main.FolderBrowserDialog1, "okButton"))
         ProgramFolders.ClickLink(main.CEXWB1, "Open a database")
-        Assert.Equal("Other - Zaltarex", main.Text)
+        Assert.Equal("Café - Zaltarex", main.Text)
         Assert.Equal(other, CurrentDB())
 
         main.FolderBrowserDialog1.SelectedPath = databases
