@@ -313,8 +313,10 @@ String, ByVal nShowCmd As Int32) As IntPtr
                 e.handled = True
             Case &H30 'information messages
                 MsgBox(e.text, MsgBoxStyle.ApplicationModal + MsgBoxStyle.Information, "Zaltarex")
+                e.handled = True
             Case Else 'other messages
-                MsgBox(e.type.ToString)
+                MsgBox(e.text)
+                e.handled = True
         End Select
     End Sub
 

@@ -163,11 +163,11 @@ Public Class MainWindowTests
         Dim information As New csExWB.DocHostShowUIShowMessageEventArgs With {.type = &H30, .text = "Saved."}
         ProgramFolders.AnswerMessageBox("OK", shown)
         ProgramFolders.RaiseBrowserEvent(main.CEXWB1, "WBDocHostShowUIShowMessage", information)
-        Assert.False(information.handled)
+        Assert.True(information.handled)
 
         ProgramFolders.AnswerMessageBox("OK", shown)
         ProgramFolders.RaiseBrowserEvent(main.CEXWB1, "WBDocHostShowUIShowMessage", New csExWB.DocHostShowUIShowMessageEventArgs With {.type = &H10, .text = "Stop"})
-        Assert.Equal({"Delete this topic?", "Delete this topic?", "Saved.", "16"}, shown)
+        Assert.Equal({"Delete this topic?", "Delete this topic?", "Saved.", "Stop"}, shown)
     End Sub
 
     <Fact>
