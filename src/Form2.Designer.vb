@@ -85,7 +85,7 @@ Partial Class Form2
         Me.CEXWB1.DownloadScripts = True
         Me.CEXWB1.DownloadSounds = True
         Me.CEXWB1.DownloadVideo = True
-        Me.CEXWB1.FileDownloadDirectory = "C:\Documents and Settings\Admin\My Documents\"
+        Me.CEXWB1.FileDownloadDirectory = System.Environment.GetFolderPath(System.Environment.SpecialFolder.MyDocuments) & "\"
         Me.CEXWB1.Location = New System.Drawing.Point(0, 24)
         Me.CEXWB1.LocationUrl = "about:blank"
         Me.CEXWB1.Name = "CEXWB1"
