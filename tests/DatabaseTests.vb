@@ -96,16 +96,17 @@ Public Class DatabaseTests
     <Fact>
     Public Sub SaveAsCopiesTheFileOrTheWholeFolder()
         Dim main As Form1 = ShowDatabase()
-        Dim savedFolder As String = Path.Combine(databases, "copy of pictures")
-        ProgramFolders.AnswerFileDialog(main.SaveFileDialog1, savedFolder)
-        ProgramFolders.ClickLink(main.CEXWB1, "Save as", 1)
-        Assert.Equal("sea", File.ReadAllText(Path.Combine(savedFolder, "sea.png")))
-
         Dim savedFile As String = Path.Combine(databases, "copy of notes.txt")
         ProgramFolders.AnswerFileDialog(main.SaveFileDialog1, savedFile)
         ProgramFolders.ClickLink(main.CEXWB1, "Save as", 0)
         Assert.Equal("notes", File.ReadAllText(savedFile))
         Assert.Equal("javascript:ResetURL()", main.CEXWB1.StatusText)
+
+        ' A folder saved after a file keeps the name given, without the file's extension.
+        Dim savedFolder As String = Path.Combine(databases, "copy of pictures")
+        ProgramFolders.AnswerFileDialog(main.SaveFileDialog1, savedFolder)
+        ProgramFolders.ClickLink(main.CEXWB1, "Save as", 1)
+        Assert.Equal("sea", File.ReadAllText(Path.Combine(savedFolder, "sea.png")))
     End Sub
 
     <Fact>
