@@ -354,7 +354,7 @@ String, ByVal nShowCmd As Int32) As IntPtr
                     fileSource = fileSource.Replace(":", ":\")
                     SaveFileDialog1.Title = "Save file as ..."
                     SaveFileDialog1.FileName = fileTitle
-        SaveFileDialog1.DefaultExt = ""
+                    SaveFileDialog1.DefaultExt = ""
                     If fileTitle.IndexOf(".") >= 0 Then
                         SaveFileDialog1.DefaultExt = fileTitle.Substring(fileTitle.IndexOf("."))
                     End If
