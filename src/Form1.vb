@@ -26,13 +26,10 @@ String, ByVal nShowCmd As Int32) As IntPtr
 
 
     Public Function Base64Decode(ByVal encodedText As String)
-        Dim encodedBytes() As Byte = Convert.FromBase64String(encodedText)
-        Dim decodedText As String = System.Text.Encoding.UTF8.GetString(encodedBytes)
-        Return decodedText
+        Return System.Text.Encoding.UTF8.GetString(Convert.FromBase64String(encodedText))
     End Function
     Public Function Base64Encode(ByVal originalText As String)
-        Dim encodingProvider As New System.Text.UTF8Encoding()
-        Return Convert.ToBase64String(encodingProvider.GetBytes(originalText))
+        Return Convert.ToBase64String(System.Text.Encoding.UTF8.GetBytes(originalText))
     End Function
 
     Private Sub IndexToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IndexToolStripMenuItem.Click
@@ -53,11 +50,7 @@ String, ByVal nShowCmd As Int32) As IntPtr
     End Function
 
     Private Function IsFolder(ByVal sPath As String) As Boolean
-        If My.Computer.FileSystem.DirectoryExists(sPath) Then
-            Return True
-        Else
-            Return False
-        End If
+        Return My.Computer.FileSystem.DirectoryExists(sPath)
     End Function
 
     Private Function IsLocalInterface(ByVal url As String) As Boolean
@@ -301,7 +294,7 @@ String, ByVal nShowCmd As Int32) As IntPtr
     Private Sub CEXWB1_NewWindow3(ByVal sender As Object, ByVal e As csExWB.NewWindow3EventArgs) Handles CEXWB1.NewWindow3
         e.Cancel = True
         Form2.Show()
-        Form2.CEXWB1.Navigate(e.url.ToString)
+        Form2.CEXWB1.Navigate(e.url)
     End Sub
 
     Private Sub CEXWB1_WBDocHostShowUIShowMessage(ByVal sender As Object, ByVal e As csExWB.DocHostShowUIShowMessageEventArgs) Handles CEXWB1.WBDocHostShowUIShowMessage
@@ -323,7 +316,7 @@ String, ByVal nShowCmd As Int32) As IntPtr
 
     Private Sub CEXWB1_NavigateComplete2(ByVal sender As Object, ByVal e As csExWB.NavigateComplete2EventArgs) Handles CEXWB1.NavigateComplete2
 
-        Dim targetURL As String = CEXWB1.LocationUrl.ToString()
+        Dim targetURL As String = CEXWB1.LocationUrl
         Dim loc As Integer = targetURL.IndexOf("#")
         Dim args As String
         Dim method As String
