@@ -299,13 +299,13 @@ String, ByVal nShowCmd As Int32) As IntPtr
 
     Private Sub CEXWB1_WBDocHostShowUIShowMessage(ByVal sender As Object, ByVal e As csExWB.DocHostShowUIShowMessageEventArgs) Handles CEXWB1.WBDocHostShowUIShowMessage
         Select Case e.type
-            Case &H21 'confirmations
+            Case MsgBoxStyle.OkCancel Or MsgBoxStyle.Question 'confirmations
                 Dim mb As MsgBoxResult = MsgBox(e.text, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Zaltarex")
                 If mb = MsgBoxResult.Yes Then
-                    e.result = &H1
+                    e.result = MsgBoxResult.Ok
                 End If
                 e.handled = True
-            Case &H30 'information messages
+            Case MsgBoxStyle.Exclamation 'information messages
                 MsgBox(e.text, MsgBoxStyle.ApplicationModal + MsgBoxStyle.Information, "Zaltarex")
                 e.handled = True
             Case Else 'other messages
