@@ -126,8 +126,8 @@ String, ByVal nShowCmd As Int32) As IntPtr
     Private Sub TransPanel1_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles TransPanel1.DragDrop
         Dim shortcut As IWshRuntimeLibrary.IWshShortcut
         If (e.Data.GetDataPresent(DataFormats.FileDrop)) Then
-            Dim dragged As Boolean = False
-            If e.KeyState = 8 Then dragged = True ' make shortcut
+            Dim makeShortcut As Boolean = False
+            If e.KeyState = 8 Then makeShortcut = True ' Ctrl key
             Dim WshShellclass As New IWshRuntimeLibrary.WshShellClass()
             Dim MyFiles As Array
             'Assign the files to an array.
@@ -136,7 +136,7 @@ String, ByVal nShowCmd As Int32) As IntPtr
             'Loop through the array and add the files to the list.
             For Each file As String In MyFiles
 
-                If dragged = True Then
+                If makeShortcut = True Then
 
                     shortcut = WshShellclass.CreateShortcut(dbPath + "\temp\dragged\" + PathInfo(file) + ".lnk")
 
