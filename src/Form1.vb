@@ -33,11 +33,11 @@ String, ByVal nShowCmd As Int32) As IntPtr
     End Function
 
     Private Sub IndexToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IndexToolStripMenuItem.Click
-        ShellExecuteA(Me.Handle, "open", "http://help.vendor.example", "", "", 4)
+        ShellExecuteA(Me.Handle, "open", "http://help.vendor.example", "", "", AppWinStyle.NormalNoFocus)
     End Sub
 
     Private Sub ZaltarexOfficialWebsiteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZaltarexOfficialWebsiteToolStripMenuItem.Click
-        ShellExecuteA(Me.Handle, "open", "http://www.vendor.example", "", "", 4)
+        ShellExecuteA(Me.Handle, "open", "http://www.vendor.example", "", "", AppWinStyle.NormalNoFocus)
     End Sub
 
     Private Function LoadDBPath() As String
@@ -103,19 +103,19 @@ String, ByVal nShowCmd As Int32) As IntPtr
     End Sub
 
     Private Sub ZaltarexWebsiteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZaltarexWebsiteToolStripMenuItem.Click
-        ShellExecuteA(Me.Handle, "open", "http://www.vendor.example", "", "", 4)
+        ShellExecuteA(Me.Handle, "open", "http://www.vendor.example", "", "", AppWinStyle.NormalNoFocus)
     End Sub
 
     Private Sub CheckUpdateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckUpdateToolStripMenuItem.Click
-        ShellExecuteA(Me.Handle, "open", "http://www.vendor.example/download/", "", "", 4)
+        ShellExecuteA(Me.Handle, "open", "http://www.vendor.example/download/", "", "", AppWinStyle.NormalNoFocus)
     End Sub
 
     Private Sub IndexToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IndexToolStripMenuItem1.Click
-        ShellExecuteA(Me.Handle, "open", "http://help.vendor.example", "", "", 4)
+        ShellExecuteA(Me.Handle, "open", "http://help.vendor.example", "", "", AppWinStyle.NormalNoFocus)
     End Sub
 
     Private Sub ContentsToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContentsToolStripMenuItem1.Click
-        ShellExecuteA(Me.Handle, "open", "C:\Program Files\Zaltarex\CodeX\usermanual.pdf", "", "", 4)
+        ShellExecuteA(Me.Handle, "open", "C:\Program Files\Zaltarex\CodeX\usermanual.pdf", "", "", AppWinStyle.NormalNoFocus)
     End Sub
 
     Private Sub SnapbackToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SnapbackToolStripMenuItem.Click
@@ -172,8 +172,8 @@ String, ByVal nShowCmd As Int32) As IntPtr
 
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Me.Hide()
-        ShellExecuteA(Me.Handle, "open", "taskkill", "/F /IM abyssws.exe", "", 0)
-        ShellExecuteA(Me.Handle, "open", "taskkill", "/F /IM php-cgi.exe", "", 0)
+        ShellExecuteA(Me.Handle, "open", "taskkill", "/F /IM abyssws.exe", "", AppWinStyle.Hide)
+        ShellExecuteA(Me.Handle, "open", "taskkill", "/F /IM php-cgi.exe", "", AppWinStyle.Hide)
     End Sub
 
     Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
@@ -231,7 +231,7 @@ String, ByVal nShowCmd As Int32) As IntPtr
 
 
     Public Sub LaunchDocument(ByVal strURL As String)
-        ShellExecuteA(Me.Handle, "open", strURL, "", "", 4)
+        ShellExecuteA(Me.Handle, "open", strURL, "", "", AppWinStyle.NormalNoFocus)
     End Sub
 
     Public Sub CreateDatabase()
@@ -336,7 +336,7 @@ String, ByVal nShowCmd As Int32) As IntPtr
 
             Select Case (method)
                 Case "#zaltarexLaunch"
-                    ShellExecuteA(Me.Handle, "open", Base64Decode(args), "", "", 4)
+                    ShellExecuteA(Me.Handle, "open", Base64Decode(args), "", "", AppWinStyle.NormalNoFocus)
                     CEXWB1.Navigate("javascript:ResetURL()")
                 Case "#zaltarexSave"
                     Dim fileSource As String

@@ -16,8 +16,8 @@ Public NotInheritable Class SplashScreen1
             ' process.
             System.Environment.SetEnvironmentVariable("PHPRC", "C:\Program Files\Zaltarex\httpd\PHP5", EnvironmentVariableTarget.User)
 
-            ' A show command of 4 displays the server window without activating it.
-            ShellExecuteA(Me.Handle, "open", "C:\Program Files\Zaltarex\httpd\abyssws.exe", "--slave", "C:\Program Files\Zaltarex\httpd", 4)
+            ' NormalNoFocus displays the server window without activating it.
+            ShellExecuteA(Me.Handle, "open", "C:\Program Files\Zaltarex\httpd\abyssws.exe", "--slave", "C:\Program Files\Zaltarex\httpd", AppWinStyle.NormalNoFocus)
             ' If Form1 was already visible the timer stays off and only a click closes the splash.
             Me.Timer1.Enabled = True
         End If
