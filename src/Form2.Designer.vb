@@ -100,10 +100,10 @@ Partial Class Form2
         Me.CEXWB1.Size = New System.Drawing.Size(792, 442)
         Me.CEXWB1.TabIndex = 2
         Me.CEXWB1.Text = "CEXWB1"
-        Me.CEXWB1.TextSize = CType(2, IfacesEnumsStructsClasses.TextSizeWB)
+        Me.CEXWB1.TextSize = IfacesEnumsStructsClasses.TextSizeWB.Medium
         Me.CEXWB1.UseInternalDownloadManager = True
         Me.CEXWB1.WBDOCDOWNLOADCTLFLAG = 112
-        Me.CEXWB1.WBDOCHOSTUIDBLCLK = CType(0, IfacesEnumsStructsClasses.DOCHOSTUIDBLCLK)
+        Me.CEXWB1.WBDOCHOSTUIDBLCLK = IfacesEnumsStructsClasses.DOCHOSTUIDBLCLK.Default
         Me.CEXWB1.WBDOCHOSTUIFLAG = 262276
         '
         'Form2
